@@ -1,0 +1,4 @@
+Partial Public Class TagTableEditor
+    Inherits System.Web.UI.UserControl
+
+End Class

@@ -1,0 +1,7 @@
+Option Strict On
+Option Explicit On
+
+Partial Public Class TagTableEditor
+    Inherits System.Web.UI.UserControl
+  
+End Class
