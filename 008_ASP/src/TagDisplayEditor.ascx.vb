@@ -1,7 +1,7 @@
 Imports System.Web.UI
 Imports System.Web.UI.WebControls
 Imports System.Web.Profile
-Imports RalteLio
+Imports TagDisplayEditor = RalteLio.TagDisplayEditor
 
 Namespace ASP
 <System.Runtime.CompilerServices.CompilerGlobalScope()> _

@@ -1,0 +1,17 @@
+Imports Xunit
+
+<Collection("Site")>
+Public Class CustomViewListTests
+
+    <Fact>
+    Public Sub ListsEachCustomViewWithViewEditAndDeleteLinks()
+        Dim html As String = New Browser().Open("CustomViewList.aspx")
+        Assert.Contains("<a href=""View.aspx?customguid=11111111-1111-1111-1111-111111111111"" style=""color:Black;"">Display view</a>", html)
+        Assert.Contains("<a href=""CustomViewEditor.aspx?customguid=11111111-1111-1111-1111-111111111111"" style=""color:Black;"">Edit</a>", html)
+        Assert.Contains("<a href=""CustomViewList.aspx?delete=11111111-1111-1111-1111-111111111111"" style=""color:Red;"">Delete</a>", html)
+        Assert.Contains("Speed view", html)
+        Assert.Contains(">Add a new custom view</a>", html)
+        Assert.Contains("<a id=""HomeHyperLink"" href=""Default.aspx"">Main</a>", html)
+    End Sub
+
+End Class
