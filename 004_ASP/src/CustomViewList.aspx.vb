@@ -168,7 +168,7 @@ Public Class customviewlist_aspx
         AlarmsHyperLink = link
         link.ApplyStyleSheetSkin(Me)
         link.ID = "AlarmsHyperLink"
-        link.NavigateUrl = "~/View.aspx?uiviewid=0"
+        link.NavigateUrl = "~/View.aspx?uiviewid=Alarms"
         link.EnableViewState = False
         Dim parser As IParserAccessor = link
         parser.AddParsedSubObject(New LiteralControl("Alarms"))

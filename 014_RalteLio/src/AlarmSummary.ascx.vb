@@ -20,7 +20,7 @@ Partial Public Class AlarmSummary
             ' False.
             If Not String.IsNullOrEmpty(clientIP) AndAlso alarmUiView IsNot Nothing Then
 
-                Dim alarmProcessor = New AlarmProcessor(clientIP, alarmUiView)
+                Dim alarmProcessor = New AlarmProcessor(clientIP, RealtimeDB.DBMethods.LoadAlarmRecords(Me.Page.Trace, Nothing))
 
                 Dim alarmSummaryInfo = alarmProcessor.GetAlarmSummaryInfo()
 

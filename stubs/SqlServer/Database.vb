@@ -36,6 +36,11 @@ End Class
 
 Public Class Database
 
+    ''' <summary>
+    ''' How long a command waits for the data recorder.
+    ''' </summary>
+    Private Shared ReadOnly CommandDelay As TimeSpan = TimeSpan.FromSeconds(2)
+
     Private ReadOnly mData As XElement
 
     Public Sub New(data As XDocument, start As DateTime)
@@ -115,6 +120,7 @@ Public Class Database
     ''' </summary>
     Public Function Execute(procedure As String, p As Dictionary(Of String, Object)) As ResultSet
         SyncLock mData
+            CarryOutCommands()
             Select Case procedure.ToLowerInvariant()
                 Case "csp_getcurrentui" : Return GetCurrentUI(p)
                 Case "csp_getuserconfiglookup" : Return GetUserConfigLookup(p)
@@ -230,30 +236,38 @@ Public Class Database
     End Function
 
     ''' <summary>
-    ''' Stores the message. A C5DRCOMMAND AckAlarms command is then carried out as the data recorder
-    ''' would: each listed alarm ("{guid},{guid}") is acknowledged by the command's user.
+    ''' Stores the message. The data recorder reads the C5DRCOMMAND messages a moment later (see
+    ''' CarryOutCommands).
     ''' </summary>
     Private Sub InsertMessage(p As Dictionary(Of String, Object))
         Dim message As New XElement("Message",
                                     New XAttribute("RecordID", Guid.NewGuid()),
                                     New XAttribute("TStamp", Stamp(DateTime.Now)),
-                                    New XAttribute("State", If(Value(p, "state"), "NEW")))
+                                    New XAttribute("State", If(Value(p, "state"), "NEW")),
+                                    New XElement("MsgXValue", Value(p, "msgXValue")))
         For Each name In {"siteID", "msgClass", "source", "destination", "recordSource"}
             If p.ContainsKey(name) Then message.SetAttributeValue(Char.ToUpperInvariant(name(0)) & name.Substring(1), p(name))
         Next
-        Dim xValue As String = CStr(Value(p, "msgXValue"))
-        message.Add(New XElement("MsgXValue", xValue))
         mData.Add(message)
+    End Sub
 
-        If Not Same(CStr(Value(p, "msgClass")), "C5DRCOMMAND") OrElse xValue Is Nothing Then Return
-        Dim command As XElement = XElement.Parse(xValue)
-        If command.Name <> "Command" OrElse command.@action <> "AckAlarms" Then Return
-        Dim ids As HashSet(Of String) = New HashSet(Of String)(command.@alarmIDs.Split(","c).Select(Function(s) s.Trim().Trim("{"c, "}"c)), StringComparer.OrdinalIgnoreCase)
-        Dim ack As String = New XElement("By", command.@user).ToString(SaveOptions.DisableFormatting)
-        For Each alarm In Rows("Alarm", Value(p, "siteID")).Where(Function(a) ids.Contains(Field(a, "RecordID")))
-            SetField(alarm, "XAckData", Field(alarm, "XAckData") & ack)
+    ''' <summary>
+    ''' Does what the data recorder does with the new C5DRCOMMAND messages once they are
+    ''' CommandDelay old: an AckAlarms command acknowledges each listed alarm ("{guid},{guid}") by
+    ''' the command's user.
+    ''' </summary>
+    Private Sub CarryOutCommands()
+        Dim due As DateTime = DateTime.Now - CommandDelay
+        For Each message In mData.Elements("Message").Where(Function(m) m.@State = "NEW" AndAlso Same(m.@MsgClass, "C5DRCOMMAND") AndAlso CDate(TimeField(m, "TStamp")) <= due).ToList()
+            message.SetAttributeValue("State", "DONE")
+            Dim command As XElement = XElement.Parse(Field(message, "MsgXValue"))
+            If command.Name <> "Command" OrElse command.@action <> "AckAlarms" Then Continue For
+            Dim ids As New HashSet(Of String)(command.@alarmIDs.Split(","c).Select(Function(s) s.Trim().Trim("{"c, "}"c)), StringComparer.OrdinalIgnoreCase)
+            Dim ack As String = New XElement("By", command.@user).ToString(SaveOptions.DisableFormatting)
+            For Each alarm In Rows("Alarm", message.@SiteID).Where(Function(a) ids.Contains(Field(a, "RecordID")))
+                SetField(alarm, "XAckData", Field(alarm, "XAckData") & ack)
+            Next
         Next
-        message.SetAttributeValue("State", "DONE")
     End Sub
 
     ''' <summary>

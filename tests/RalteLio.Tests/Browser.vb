@@ -20,8 +20,18 @@ Public Class Browser
     Public Property Url As Uri
     Public Property Response As HttpResponseMessage
 
-    Public Sub New(Optional userAgent As String = CookieAgent)
-        mClient = New HttpClient(New HttpClientHandler With {.CookieContainer = Cookies}) With {.BaseAddress = SiteFixture.BaseUrl}
+    ''' <param name="fromAddress">The loopback address to connect from, which the site takes as the
+    ''' client's name (127.0.0.1 is "localhost").</param>
+    Public Sub New(Optional userAgent As String = CookieAgent, Optional fromAddress As String = "127.0.0.1")
+        Dim handler As New SocketsHttpHandler With {.CookieContainer = Cookies}
+        handler.ConnectCallback =
+            Function(context, cancel)
+                Dim socket As New Sockets.Socket(Sockets.SocketType.Stream, Sockets.ProtocolType.Tcp)
+                socket.Bind(New IPEndPoint(IPAddress.Parse(fromAddress), 0))
+                socket.Connect(context.DnsEndPoint)
+                Return New ValueTask(Of IO.Stream)(New Sockets.NetworkStream(socket, ownsSocket:=True))
+            End Function
+        mClient = New HttpClient(handler) With {.BaseAddress = SiteFixture.BaseUrl}
         mClient.DefaultRequestHeaders.UserAgent.ParseAdd(userAgent)
     End Sub
 
