@@ -36,7 +36,7 @@ Partial Class _Default
         Dim dbErrMsg As String = Nothing
 
         Try
-            Dim ViewRecords As IList(Of UIViewRecord) = LoadUIViewRecords(Page.Trace, DBMethods.UIViewLoadOptions.WebPageView, dbErrMsg)
+            Dim ViewRecords As IList(Of UIViewRecord) = LoadUIViewRecords(Page.Trace, DBMethods.UIViewLoadOptions.ID_Title_URL_Only, dbErrMsg)
             ' The message is read right after each call, before the next call reuses dbErrMsg.
             AddErrorMsg(dbErrMsg)
             Dim CustomWebViewRecords As IList(Of CustomWebViewDefRecord) = LoadCustomWebViewDefRecords(Page.Trace, dbErrMsg)
@@ -138,7 +138,7 @@ Partial Class _Default
         Dim dbErrMsg As String = Nothing
 
         Try
-            Dim lr As LookupRecord = DBMethods.LoadLookupRecord(Page.Trace, DBMethods.LookupTable.ApplicationLookup, "C5LOOKUP", DBConstants.FacilityNameLookupItemName, dbErrMsg)
+            Dim lr As LookupRecord = DBMethods.LoadLookupRecord(Page.Trace, DBMethods.LookupTable.UserConfig, "C5LOOKUP", DBConstants.FacilityNameLookupItemName, dbErrMsg)
             AddErrorMsg(dbErrMsg)
             If lr IsNot Nothing AndAlso Not String.IsNullOrEmpty(lr.ItemValue) Then
                 sFacilityName = lr.ItemValue
