@@ -30,6 +30,8 @@ if [ "$build" = 1 ]; then
 fi
 
 run=$(mktemp -d /tmp/raltelio-run.XXXXXX)
+# Started as root, nginx's workers run as an unprivileged user and keep large POST bodies here.
+chmod 755 "$run"
 trap 'kill $(jobs -p) 2>/dev/null; wait; rm -rf "$run"' EXIT
 trap 'exit 0' INT TERM
 

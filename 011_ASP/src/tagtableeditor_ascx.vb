@@ -670,6 +670,600 @@ Partial Public Class tagtableeditor_ascx
         Return __ctrl
     End Function
 
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR1C8() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR1C8 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR1C8"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR1C8()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR1C9() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR1C9 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR1C9"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR1C9() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR1C9 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR1C9"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR1C9()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR1C10() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR1C10 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR1C10"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR1C10() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR1C10 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR1C10"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR1C10()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR1C11() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR1C11 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR1C11"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR1C11() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR1C11 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR1C11"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR1C11()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR1C12() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR1C12 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR1C12"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR1C12() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR1C12 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR1C12"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR1C12()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    ''' <summary>
+    ''' Row 1's cells in column order: the row editor, then a display editor for each column.
+    ''' </summary>
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Sub __BuildControl__control4(ByVal __ctrl As TableCellCollection)
+        Dim __ctrl1 As TableCell = Me.__BuildControlCellR1C0()
+        __ctrl.Add(__ctrl1)
+        Dim __ctrl2 As TableCell = Me.__BuildControlCellR1C1()
+        __ctrl.Add(__ctrl2)
+        Dim __ctrl3 As TableCell = Me.__BuildControlCellR1C2()
+        __ctrl.Add(__ctrl3)
+        Dim __ctrl4 As TableCell = Me.__BuildControlCellR1C3()
+        __ctrl.Add(__ctrl4)
+        Dim __ctrl5 As TableCell = Me.__BuildControlCellR1C4()
+        __ctrl.Add(__ctrl5)
+        Dim __ctrl6 As TableCell = Me.__BuildControlCellR1C5()
+        __ctrl.Add(__ctrl6)
+        Dim __ctrl7 As TableCell = Me.__BuildControlCellR1C6()
+        __ctrl.Add(__ctrl7)
+        Dim __ctrl8 As TableCell = Me.__BuildControlCellR1C7()
+        __ctrl.Add(__ctrl8)
+        Dim __ctrl9 As TableCell = Me.__BuildControlCellR1C8()
+        __ctrl.Add(__ctrl9)
+        Dim __ctrl10 As TableCell = Me.__BuildControlCellR1C9()
+        __ctrl.Add(__ctrl10)
+        Dim __ctrl11 As TableCell = Me.__BuildControlCellR1C10()
+        __ctrl.Add(__ctrl11)
+        Dim __ctrl12 As TableCell = Me.__BuildControlCellR1C11()
+        __ctrl.Add(__ctrl12)
+        Dim __ctrl13 As TableCell = Me.__BuildControlCellR1C12()
+        __ctrl.Add(__ctrl13)
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTableRow1() As TableRow
+        Dim __ctrl As New TableRow()
+        TableRow1 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "TableRow1"
+        Me.__BuildControl__control4(__ctrl.Cells)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagTableRowEditorR2() As tagtableroweditor_ascx
+        Dim __ctrl As New tagtableroweditor_ascx()
+        TagTableRowEditorR2 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagTableRowEditorR2"
+        __ctrl.RowNumber = 2
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR2C0() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR2C0 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR2C0"
+        __ctrl.BackColor = System.Drawing.Color.Gray
+        Dim __ctrl1 As tagtableroweditor_ascx = Me.__BuildControlTagTableRowEditorR2()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR2C1() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR2C1 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR2C1"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR2C1() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR2C1 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR2C1"
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR2C1()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR2C2() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR2C2 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR2C2"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR2C2() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR2C2 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR2C2"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR2C2()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR2C3() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR2C3 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR2C3"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR2C3() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR2C3 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR2C3"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR2C3()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR2C4() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR2C4 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR2C4"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR2C4() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR2C4 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR2C4"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR2C4()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR2C5() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR2C5 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR2C5"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR2C5() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR2C5 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR2C5"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR2C5()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR2C6() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR2C6 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR2C6"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR2C6() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR2C6 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR2C6"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR2C6()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR2C7() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR2C7 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR2C7"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR2C7() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR2C7 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR2C7"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR2C7()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR2C8() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR2C8 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR2C8"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR2C8() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR2C8 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR2C8"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR2C8()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR2C9() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR2C9 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR2C9"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR2C9() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR2C9 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR2C9"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR2C9()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR2C10() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR2C10 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR2C10"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR2C10() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR2C10 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR2C10"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR2C10()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR2C11() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR2C11 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR2C11"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR2C11() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR2C11 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR2C11"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR2C11()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR2C12() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR2C12 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR2C12"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR2C12() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR2C12 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR2C12"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR2C12()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    ''' <summary>
+    ''' Row 2's cells in column order: the row editor, then a display editor for each column.
+    ''' </summary>
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Sub __BuildControl__control5(ByVal __ctrl As TableCellCollection)
+        Dim __ctrl1 As TableCell = Me.__BuildControlCellR2C0()
+        __ctrl.Add(__ctrl1)
+        Dim __ctrl2 As TableCell = Me.__BuildControlCellR2C1()
+        __ctrl.Add(__ctrl2)
+        Dim __ctrl3 As TableCell = Me.__BuildControlCellR2C2()
+        __ctrl.Add(__ctrl3)
+        Dim __ctrl4 As TableCell = Me.__BuildControlCellR2C3()
+        __ctrl.Add(__ctrl4)
+        Dim __ctrl5 As TableCell = Me.__BuildControlCellR2C4()
+        __ctrl.Add(__ctrl5)
+        Dim __ctrl6 As TableCell = Me.__BuildControlCellR2C5()
+        __ctrl.Add(__ctrl6)
+        Dim __ctrl7 As TableCell = Me.__BuildControlCellR2C6()
+        __ctrl.Add(__ctrl7)
+        Dim __ctrl8 As TableCell = Me.__BuildControlCellR2C7()
+        __ctrl.Add(__ctrl8)
+        Dim __ctrl9 As TableCell = Me.__BuildControlCellR2C8()
+        __ctrl.Add(__ctrl9)
+        Dim __ctrl10 As TableCell = Me.__BuildControlCellR2C9()
+        __ctrl.Add(__ctrl10)
+        Dim __ctrl11 As TableCell = Me.__BuildControlCellR2C10()
+        __ctrl.Add(__ctrl11)
+        Dim __ctrl12 As TableCell = Me.__BuildControlCellR2C11()
+        __ctrl.Add(__ctrl12)
+        Dim __ctrl13 As TableCell = Me.__BuildControlCellR2C12()
+        __ctrl.Add(__ctrl13)
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTableRow2() As TableRow
+        Dim __ctrl As New TableRow()
+        TableRow2 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "TableRow2"
+        ' Rows after the first start hidden; AddRow shows them one at a time.
+        __ctrl.Visible = False
+        Me.__BuildControl__control5(__ctrl.Cells)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagTableRowEditorR3() As tagtableroweditor_ascx
+        Dim __ctrl As New tagtableroweditor_ascx()
+        TagTableRowEditorR3 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagTableRowEditorR3"
+        __ctrl.RowNumber = 3
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR3C0() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR3C0 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR3C0"
+        __ctrl.BackColor = System.Drawing.Color.Gray
+        Dim __ctrl1 As tagtableroweditor_ascx = Me.__BuildControlTagTableRowEditorR3()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR3C1() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR3C1 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR3C1"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR3C1() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR3C1 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR3C1"
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR3C1()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR3C2() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR3C2 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR3C2"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR3C2() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR3C2 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR3C2"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR3C2()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR3C3() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR3C3 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR3C3"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR3C3() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR3C3 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR3C3"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR3C3()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR3C4() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR3C4 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR3C4"
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlCellR3C4() As TableCell
+        Dim __ctrl As New TableCell()
+        CellR3C4 = __ctrl
+        __ctrl.ApplyStyleSheetSkin(Me.Page)
+        __ctrl.ID = "CellR3C4"
+        __ctrl.Visible = False
+        Dim __ctrl1 As tagdisplayeditor_ascx = Me.__BuildControlTagDisplayEditorR3C4()
+        Dim __parser As IParserAccessor = __ctrl
+        __parser.AddParsedSubObject(__ctrl1)
+        Return __ctrl
+    End Function
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Private Function __BuildControlTagDisplayEditorR3C5() As tagdisplayeditor_ascx
+        Dim __ctrl As New tagdisplayeditor_ascx()
+        TagDisplayEditorR3C5 = __ctrl
+        __ctrl.InitializeAsUserControl(Me.Page)
+        __ctrl.ID = "TagDisplayEditorR3C5"
+        Return __ctrl
+    End Function
+
 #End Region
 
 End Class

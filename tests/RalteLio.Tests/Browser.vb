@@ -63,6 +63,17 @@ Public Class Browser
     End Function
 
     ''' <summary>
+    ''' Saves a new custom view with this title in the editor ("Save - go back to editor") and
+    ''' returns its record ID.
+    ''' </summary>
+    Public Function SaveNewCustomView(title As String) As String
+        Open("CustomViewEditor.aspx")
+        Click("SaveButton", New Dictionary(Of String, String) From {{"TitleTextBox", title}})
+        Click("ConfirmSaveYes2Button")
+        Return Url.Query.Substring("?customguid=".Length)
+    End Function
+
+    ''' <summary>
     ''' The value a field of the current page holds, Nothing when the page has no such field.
     ''' </summary>
     Public Function FieldValue(name As String) As String

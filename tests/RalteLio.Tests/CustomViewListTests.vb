@@ -14,4 +14,19 @@ Public Class CustomViewListTests
         Assert.Contains("<a id=""HomeHyperLink"" href=""Default.aspx"">Main</a>", html)
     End Sub
 
+    <Fact>
+    Public Sub DeleteAsksFirstAndNoKeepsTheView()
+        Dim browser As New Browser()
+        browser.Open("CustomViewList.aspx?delete=33333333-3333-3333-3333-333333333333")
+        Assert.Contains("Delete this custom view?", browser.Html)
+        Assert.DoesNotContain("Doomed view", browser.Html)
+        browser.Click("CancelButton")
+        Assert.Contains(">Doomed view</a>", browser.Html)
+        browser.Open("CustomViewList.aspx?delete=33333333-3333-3333-3333-333333333333")
+        browser.Click("DeleteButton")
+        Assert.Equal("/CustomViewList.aspx", browser.Url.PathAndQuery)
+        Assert.DoesNotContain("Doomed view", browser.Html)
+        Assert.Contains(">Speed view</a>", browser.Html)
+    End Sub
+
 End Class
