@@ -56,6 +56,8 @@ http {
   server {
     listen 127.0.0.1:$http;
     root $webroot;
+    # The pages are UTF-8, which Mono's responses don't name.
+    charset utf-8;
     location / {
       fastcgi_pass 127.0.0.1:$fastcgi;
       include /etc/nginx/fastcgi_params;
