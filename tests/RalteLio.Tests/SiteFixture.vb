@@ -36,7 +36,11 @@ Public Class SiteFixture
                     If client.GetAsync(New Uri(BaseUrl, "ErrorPage.aspx")).Result.IsSuccessStatusCode Then Exit Do
                 Catch ex As AggregateException
                 End Try
-                If DateTime.Now > deadline OrElse mSite.HasExited Then Throw New InvalidOperationException("The site did not start.")
+                If DateTime.Now > deadline OrElse mSite.HasExited Then
+                    ' xunit does not dispose a fixture whose constructor failed.
+                    Dispose()
+                    Throw New InvalidOperationException("The site did not start.")
+                End If
                 Threading.Thread.Sleep(500)
             Loop
         End Using
