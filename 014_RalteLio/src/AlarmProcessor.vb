@@ -252,10 +252,11 @@ Public Class AlarmProcessor
                         ' pick.
                         newerAlarm = (DateDiff(DateInterval.Second, alarmRow.ActiveDate, mostSevereAlarm.ActiveDate) <= 0)
 
-                        ' Replaces the pick only with a row that is at least as new and has a
-                        ' strictly higher AlarmSeverity value. On a tie the earlier pick stays, so
-                        ' the result depends on list order.
-                        If newerAlarm AndAlso alarmRow.Severity > mostSevereAlarm.Severity Then
+                        ' Replaces the pick with a row of strictly higher AlarmSeverity value, or
+                        ' with one of the same severity that is at least as new. Between rows of
+                        ' the same severity and start time, the later row in the list wins.
+                        If alarmRow.Severity > mostSevereAlarm.Severity OrElse
+                           (newerAlarm AndAlso alarmRow.Severity = mostSevereAlarm.Severity) Then
                             mostSevereAlarm = alarmRow
                         End If
 

@@ -31,9 +31,10 @@ Partial Public Class AlarmSummary
             End If
 
         Catch ex As Exception
-            ' Errors are only traced, so the page still renders and the literal keeps whatever
-            ' text it already had.
+            ' Errors are traced and the banner is cleared, so the page still renders without a
+            ' stale banner.
             Trace.Warn("Exception", "RALTELIO-0039", ex)
+            AlarmSummaryHtml.Text = Nothing
         End Try
 
     End Sub

@@ -56,10 +56,15 @@ Public Class CustomViewEditor
         MultiView1.ActiveViewIndex = 0
     End Sub
 
+    ''' <summary>
+    ''' If the save fails, the user stays in the editor with the current edits.
+    ''' </summary>
     Protected Sub ConfirmSaveYes1Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConfirmSaveYes1Button.Click
-        SaveToDatabase()
+        Dim newRecID = SaveToDatabase()
         MultiView1.ActiveViewIndex = 0
-        Response.Redirect("~/Default.aspx")
+        If Not String.IsNullOrEmpty(newRecID) Then
+            Response.Redirect("~/Default.aspx")
+        End If
     End Sub
 
     ''' <summary>
@@ -86,12 +91,12 @@ Public Class CustomViewEditor
             ' An empty title is replaced so the record is never written without one.
             If String.IsNullOrEmpty(title) Then title = "new custom view"
             customRecord = New CustomWebViewDefRecord With {.RecordID = recID, .SiteID = siteID, .ConfigClass = "C5LOOKUP-CUSTOMWEBVIEWDEF", .Title = title, .XValue = xval}
-            DBMethods.WriteCustomWebViewDefRecord(Me.Page.Trace, customRecord, Nothing)
+            If Not DBMethods.WriteCustomWebViewDefRecord(Me.Page.Trace, customRecord, Nothing) Then Return Nothing
             Return customRecord.RecordID
         Catch ex As Exception
             Trace.Warn("Exception", "RALTELIO-0027", ex)
-            ' Any failure, including a missing SiteID setting, yields Nothing. Callers treat that
-            ' as "not saved".
+            ' Any failure, including a failed write or a missing SiteID setting, yields Nothing.
+            ' Callers treat that as "not saved".
             Return Nothing
         End Try
     End Function

@@ -76,7 +76,7 @@ Partial Public Class CustomViewList
                     Me.myTable.Rows.Add(newRow)
                     Dim currentCell As TableCell = Nothing
 
-                    currentCell = Me.CreateNewCellWithHyperlink(defRecord.Title, _
+                    currentCell = Me.CreateNewCellWithHyperlink(Server.HtmlEncode(defRecord.Title), _
                                                                 String.Format("~/View.aspx?customguid={0}", _
                                                                               defRecord.RecordID), Color.Black)
                     newRow.Cells.Add(currentCell)

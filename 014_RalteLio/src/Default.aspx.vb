@@ -59,30 +59,34 @@ Partial Public Class _Default
             Dim linkList As New List(Of OneLink)
 
             Dim firstUIView As Boolean = False
-            For Each viewDefRecord As UIViewRecord In uiViewRecordList
-                If Not String.IsNullOrEmpty(viewDefRecord.ItemName) Then
-                    Dim url As String = String.Format("~/View.aspx?uiviewid={0}", viewDefRecord.ItemID)
-                    Dim oneLink As New OneLink()
-                    oneLink.Title = viewDefRecord.ItemName
-                    oneLink.URL = url
-                    linkList.Add(oneLink)
+            If uiViewRecordList IsNot Nothing Then
+                For Each viewDefRecord As UIViewRecord In uiViewRecordList
+                    If Not String.IsNullOrEmpty(viewDefRecord.ItemName) Then
+                        Dim url As String = String.Format("~/View.aspx?uiviewid={0}", viewDefRecord.ItemID)
+                        Dim oneLink As New OneLink()
+                        oneLink.Title = viewDefRecord.ItemName
+                        oneLink.URL = url
+                        linkList.Add(oneLink)
 
-                End If
-            Next
+                    End If
+                Next
+            End If
 
             If firstUIView Then
                 literalViewsAndLinks.Text = "Views &amp; Links"
             End If
 
-            For Each defRecord As CustomWebViewDefRecord In customWebViewDefRecordList
-                If Not String.IsNullOrEmpty(defRecord.Title) Then
-                    Dim oneLink As New OneLink()
-                    oneLink.Title = defRecord.Title
-                    oneLink.URL = String.Format("~/View.aspx?customguid={0}", defRecord.RecordID)
-                    linkList.Add(oneLink)
+            If customWebViewDefRecordList IsNot Nothing Then
+                For Each defRecord As CustomWebViewDefRecord In customWebViewDefRecordList
+                    If Not String.IsNullOrEmpty(defRecord.Title) Then
+                        Dim oneLink As New OneLink()
+                        oneLink.Title = defRecord.Title
+                        oneLink.URL = String.Format("~/View.aspx?customguid={0}", defRecord.RecordID)
+                        linkList.Add(oneLink)
 
-                End If
-            Next
+                    End If
+                Next
+            End If
 
             Dim targetPlaceHolder As PlaceHolder = Nothing
             Dim placeHolder1 As PlaceHolder = _
@@ -109,7 +113,7 @@ Partial Public Class _Default
                 End If
 
                 Dim link As New HyperLink()
-                link.Text = oneLink.Title
+                link.Text = Server.HtmlEncode(oneLink.Title)
                 link.NavigateUrl = oneLink.URL
                 targetPlaceHolder.Controls.Add(link)
 

@@ -181,6 +181,9 @@ Public Class TagDisplay
         If (Not (hasTitle OrElse hasValue OrElse hasMc)) Then
             ' display an error msg
             Me.ErrorMsgText = "(not configured)"
+        ElseIf Me.ErrorMsgText = "(not configured)" Then
+            ' configured since that message was shown
+            Me.ErrorMsgText = Nothing
         End If
 
         ' Only show the BreakAfterTitle literal if the TitleLabel is visible AND 

@@ -42,6 +42,7 @@ Public Class TagDisplayUpdater
                 td.MCToolTip = Nothing
                 td.LastUpdateText = Nothing
                 td.ErrorMsgText = Nothing
+                td.IsLastUpdateOutdated = False
             Next
             ' Covers an empty list and a list where every tag ID is 0. No query is issued, and the
             ' cleared texts stay as they are.
@@ -158,5 +159,8 @@ Public Class TagDisplayUpdater
         tempstr = td1.ValueText
         td1.ValueText = td2.ValueText
         td2.ValueText = tempstr
+        Dim tempbool As Boolean = td1.IsLastUpdateOutdated
+        td1.IsLastUpdateOutdated = td2.IsLastUpdateOutdated
+        td2.IsLastUpdateOutdated = tempbool
     End Sub
 End Class

@@ -116,14 +116,13 @@ Public Class TagTable
                 ' Every row up to the highest row number is shown with every column up to the
                 ' highest column number, even where no cell is defined. For example, cells at
                 ' (0,3) and (2,0) show rows 0 to 2 and columns 0 to 3, which is 12 cells. Rows and
-                ' cells outside that range keep their current visibility. An index past the
-                ' table's bounds throws, and the method returns False with the earlier rows
-                ' already shown.
-                For i = 0 To maxRowNumber
+                ' cells outside that range are hidden. An index past the table's bounds throws,
+                ' and the method returns False with the earlier rows already shown.
+                For i = 0 To Math.Max(maxRowNumber, Me.myTable.Rows.Count - 1)
                     Dim aRow As TableRow = Me.myTable.Rows(i)
-                    aRow.Visible = True
-                    For j = 0 To maxColumnNumber
-                        aRow.Cells(j).Visible = True
+                    aRow.Visible = (i <= maxRowNumber)
+                    For j = 0 To Math.Max(maxColumnNumber, aRow.Cells.Count - 1)
+                        aRow.Cells(j).Visible = (j <= maxColumnNumber)
                     Next
                 Next
 
@@ -143,8 +142,8 @@ Public Class TagTable
 
             End If
 
-            ' This also returns True when deserialization yields Nothing, with nothing changed.
-            Return True
+            ' False when deserialization yields Nothing, with nothing changed.
+            Return tagTableDef IsNot Nothing
 
         Catch ex As Exception
             Debug.Assert(False)

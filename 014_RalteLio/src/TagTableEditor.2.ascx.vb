@@ -356,8 +356,8 @@ Partial Public Class TagTableEditor
         Return Nothing
     End Function
     ''' <summary>
-    ''' Returns False for a definition with no cells, or on an exception. In both cases the table is
-    ''' left unchanged.
+    ''' Returns False for text that yields no definition, a definition with no cells, or on an
+    ''' exception. In all three cases the table is left unchanged.
     ''' </summary>
     Public Function DeserializeFromXML(ByVal xmlText As String) As Boolean
         Try
@@ -387,8 +387,10 @@ Partial Public Class TagTableEditor
 
                 ' delete/add rows until RowCount=maxDeserializedRowIndex
                 ' delete/add cols until ColCount=maxDeserializedColumnIndex
-                Dim currentRowCount As Integer = maxDeserializedRowIndex + 1
-                Dim currentColumnCount As Integer = maxDeserializedColumnIndex + 1
+                ' Both are held to the table's maximum, past which AddRow and AddColumn add
+                ' nothing; cells beyond it have no editor and are skipped below.
+                Dim currentRowCount As Integer = Math.Min(maxDeserializedRowIndex + 1, MaxRowCount)
+                Dim currentColumnCount As Integer = Math.Min(maxDeserializedColumnIndex + 1, MaxColumnCount)
                 While RowCount < currentRowCount : AddRow() : End While
                 ' Deleting from the end needs no swaps and leaves the existing contents in place.
                 While RowCount > currentRowCount : DeleteRow(RowCount) : End While
@@ -410,7 +412,7 @@ Partial Public Class TagTableEditor
                     End If
                 Next
             End If
-            Return True
+            Return tableDef IsNot Nothing
         Catch ex As Exception
             Debug.Assert(False)
             Trace.Warn("Exception", "RALTELIO-0033", ex)

@@ -137,8 +137,8 @@ Partial Class View
             XmlToHtmlTransform.Visible = False
             myCustomTagTable.Visible = False
         Else
-            PageTitleLiteral.Text = myCustomWebViewDefRecord.Title
-            ViewTitleLabel.Text = myCustomWebViewDefRecord.Title
+            PageTitleLiteral.Text = Server.HtmlEncode(myCustomWebViewDefRecord.Title)
+            ViewTitleLabel.Text = Server.HtmlEncode(myCustomWebViewDefRecord.Title)
             ' This value is passed to the overload that takes an outdated flag.
             Dim aResult As Boolean = False
             myCustomTagTable.DeserializeFromXML(myCustomWebViewDefRecord.XValue)

@@ -149,6 +149,8 @@ Public Class XMLSerializer(Of T As {New})
 
         Finally
             serializer = Nothing
+            ' Closing the reader also closes its StringReader (CloseInput).
+            If myXmlReader IsNot Nothing Then myXmlReader.Close()
 
         End Try
 

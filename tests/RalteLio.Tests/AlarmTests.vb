@@ -15,9 +15,9 @@ Public Class AlarmTests
         ' Newest first; log-only alarms and those cleared before the window are left out.
         Assert.Equal(5, rows.Length)
         Assert.Matches("^<tr> <td class=""BorderBottomLight BorderRightLight AlarmInactiveAcked"">Shift</td> <td class=""BorderBottomLight BorderRightLight AlarmInfo"">Info</td> <td [^>]*>Report ready</td> <td [^>]*>\d\d:\d\d:\d\d</td> <td [^>]*>\d\d:\d\d:\d\d</td> </tr>$", rows(0))
-        Assert.Contains("<td class=""BorderBottomLight BorderRightLight"">Boiler</td> <td class=""BorderBottomLight BorderRightLight AlarmSerious"">Serious</td> <td class=""BorderBottomLight BorderRightLight"">Drum level low *</td>", rows(1))
-        Assert.Contains("AlarmWarning"">Warning</td> <td class=""BorderBottomLight BorderRightLight AlarmInactiveAcked"">Shell hot</td>", rows(2))
-        Assert.Contains(">Belt slip *</td>", rows(3))
+        Assert.Contains(">Belt slip *</td>", rows(1))
+        Assert.Contains("<td class=""BorderBottomLight BorderRightLight"">Boiler</td> <td class=""BorderBottomLight BorderRightLight AlarmSerious"">Serious</td> <td class=""BorderBottomLight BorderRightLight"">Drum level low *</td>", rows(2))
+        Assert.Contains("AlarmWarning"">Warning</td> <td class=""BorderBottomLight BorderRightLight AlarmInactiveAcked"">Shell hot</td>", rows(3))
         Assert.Contains("AlarmInactiveAcked"">Flame failure</td>", rows(4))
         Assert.Contains("<input type=""submit"" name=""AlarmList$AckButton1"" value=""* Acknowledge"" id=""AlarmList_AckButton1"" />", html)
         Assert.DoesNotContain("Acknowledgment pending...", html)
@@ -43,6 +43,7 @@ Public Class AlarmTests
     <Fact>
     Public Sub BannerCountsThisClientsAlarmsAndShowsTheNewest()
         Dim html As String = New Browser().Open("View.aspx?uiviewid=10")
+        ' The serious alarm comes before the newer warning (Belt slip).
         Assert.Matches("<div class=""AlarmBannerBoxSerious AlarmSerious"">\s*<a href=""View.aspx\?uiviewid=Alarms"" class=""AlarmSerious"">2 Alarms</a>&emsp;&emsp; Drum level low", html)
         Dim oneAlarm As String = New Browser(fromAddress:="127.0.0.3").Open("View.aspx?customguid=22222222-2222-2222-2222-222222222222")
         Assert.Matches("<div class=""AlarmBannerBoxWarning AlarmWarning"">\s*<a href=""View.aspx\?uiviewid=Alarms"" class=""AlarmWarning"">1 Alarm</a>&emsp;&emsp; Belt slip", oneAlarm)

@@ -9,7 +9,8 @@ Public Class CustomViewListTests
         Assert.Contains("<a href=""View.aspx?customguid=11111111-1111-1111-1111-111111111111"" style=""color:Black;"">Display view</a>", html)
         Assert.Contains("<a href=""CustomViewEditor.aspx?customguid=11111111-1111-1111-1111-111111111111"" style=""color:Black;"">Edit</a>", html)
         Assert.Contains("<a href=""CustomViewList.aspx?delete=11111111-1111-1111-1111-111111111111"" style=""color:Red;"">Delete</a>", html)
-        Assert.Contains("Speed view", html)
+        ' A title is text, not markup.
+        Assert.Contains(">Speed &lt;b&gt;view&lt;/b&gt;</a>", html)
         Assert.Contains(">Add a new custom view</a>", html)
         Assert.Contains("<a id=""HomeHyperLink"" href=""Default.aspx"">Main</a>", html)
     End Sub
@@ -26,7 +27,7 @@ Public Class CustomViewListTests
         browser.Click("DeleteButton")
         Assert.Equal("/CustomViewList.aspx", browser.Url.PathAndQuery)
         Assert.DoesNotContain("Doomed view", browser.Html)
-        Assert.Contains(">Speed view</a>", browser.Html)
+        Assert.Contains(">Speed &lt;b&gt;view&lt;/b&gt;</a>", browser.Html)
     End Sub
 
 End Class

@@ -33,6 +33,11 @@ Public Class EditorTests
         Assert.Contains("TagDisplayEditorR1C1_MyTagDisplay_TitleLabel"" style=""font-size:14pt;"">", html)
         Assert.Contains("TagDisplayEditorR1C1_MyTagDisplay_ValueLabel"" style=""font-weight:bold;font-size:30pt;"">", html)
 
+        ' A cell past the last row is left out.
+        html = browser.Open("CustomViewEditor.aspx?customguid=44444444-4444-4444-4444-444444444444")
+        Assert.Equal(10, Cells(html).Length)
+        Assert.Equal("R10C1: (not configured)", Cells(html).Last())
+
         html = browser.Open("CustomViewEditor.aspx")
         Assert.Equal("", browser.FieldValue("TitleTextBox"))
         Assert.Equal({"R1C1: (not configured)"}, Cells(html))
@@ -86,13 +91,16 @@ Public Class EditorTests
         browser.Click(Editor & "OkAllButton", Fields(Editor & "TagDisplayEditorR1C1$Edit_TitleTextbox", "A", Editor & "TagDisplayEditorR1C2$Edit_TitleTextbox", "B",
                                                       Editor & "TagDisplayEditorR2C1$Edit_TitleTextbox", "C", Editor & "TagDisplayEditorR2C2$Edit_TitleTextbox", "D"))
         Assert.Equal({"R1C1: A", "R1C2: B", "R2C1: C", "R2C2: D"}, Cells(browser.Html))
-        browser.PostBack(Editor & "TagTableColEditorC1$MoveRightButton")
-        Assert.Equal({"R1C1: B", "R1C2: A", "R2C1: D", "R2C2: C"}, Cells(browser.Html))
+        ' A cell being edited moves with its pending edit.
+        browser.Click(Editor & "TagDisplayEditorR1C1$Display_EditButton")
+        browser.PostBack(Editor & "TagTableColEditorC1$MoveRightButton", Fields(Editor & "TagDisplayEditorR1C1$Edit_TitleTextbox", "E"))
+        browser.Click(Editor & "TagDisplayEditorR1C2$Edit_OkButton")
+        Assert.Equal({"R1C1: B", "R1C2: E", "R2C1: D", "R2C2: C"}, Cells(browser.Html))
         browser.PostBack(Editor & "TagTableRowEditorR2$MoveUpButton")
-        Assert.Equal({"R1C1: D", "R1C2: C", "R2C1: B", "R2C2: A"}, Cells(browser.Html))
+        Assert.Equal({"R1C1: D", "R1C2: C", "R2C1: B", "R2C2: E"}, Cells(browser.Html))
         browser.PostBack(Editor & "TagTableColEditorC2$MoveLeftButton")
         browser.PostBack(Editor & "TagTableRowEditorR1$MoveDownButton")
-        Assert.Equal({"R1C1: A", "R1C2: B", "R2C1: C", "R2C2: D"}, Cells(browser.Html))
+        Assert.Equal({"R1C1: E", "R1C2: B", "R2C1: C", "R2C2: D"}, Cells(browser.Html))
         browser.PostBack(Editor & "TagTableColEditorC1$DeleteButton")
         Assert.Equal({"R1C1: B", "R2C1: D"}, Cells(browser.Html))
         browser.PostBack(Editor & "TagTableRowEditorR1$DeleteButton")
@@ -139,6 +147,12 @@ Public Class EditorTests
         Assert.Contains(">1500.250</span>", html)
         browser.Open("CustomViewList.aspx?delete=" & link.Groups(1).Value)
         browser.Click("DeleteButton")
+
+        ' A save that fails keeps the editor and its edits.
+        browser.Open("CustomViewEditor.aspx?customguid=not-a-record")
+        browser.Click("SaveButton", Fields("TitleTextBox", "Not saved"))
+        browser.Click("ConfirmSaveYes1Button")
+        Assert.Equal("Not saved", browser.FieldValue("TitleTextBox"))
     End Sub
 
     <Fact>

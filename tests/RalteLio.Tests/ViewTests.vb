@@ -54,6 +54,10 @@ Public Class ViewTests
         ' The newest value's time, flagged as old because a tag is outdated.
         Assert.Matches("class=""lblLastUpdated_CommError"">Updated \d\d:\d\d:\d\d</span>", html)
         Assert.Contains("<span id=""lblOutdatedMsg"">Data is old</span>", html)
+        ' A title is text, not markup.
+        html = New Browser().Open("View.aspx?customguid=22222222-2222-2222-2222-222222222222")
+        Assert.Contains("<span id=""ViewTitleLabel"" class=""UIViewPageTitle"">Speed &lt;b&gt;view&lt;/b&gt;</span>", html)
+        Assert.Matches("<title>\s*Speed &lt;b&gt;view&lt;/b&gt;\s*</title>", html)
     End Sub
 
     <Fact>
