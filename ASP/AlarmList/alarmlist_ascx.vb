@@ -27,7 +27,7 @@ Namespace ASP
             Get
                 ' DirectCast throws InvalidCastException if the profile is not a DefaultProfile,
                 ' and returns Nothing when there is no profile.
-                Return DirectCast(CObj(Me.Context.Profile), DefaultProfile)
+                Return DirectCast(Me.Context.Profile, DefaultProfile)
             End Get
         End Property
 
