@@ -52,7 +52,7 @@ Public Class alarmsummary_ascx
         Dim names(0) As String
         names(0) = "Arial"
         fontInfo.Names = names
-        parser = CType(panel, System.Web.UI.IParserAccessor)
+        parser = panel
         parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "    "))
         literal = __BuildControlAlarmSummaryHtml()
         parser.AddParsedSubObject(literal)
@@ -63,7 +63,7 @@ Public Class alarmsummary_ascx
     <System.Diagnostics.DebuggerNonUserCode()> _
     Private Sub __BuildControlTree(ByVal __ctrl As alarmsummary_ascx)
         Dim panel As System.Web.UI.WebControls.Panel = __BuildControlMainPanel()
-        Dim parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
+        Dim parser As System.Web.UI.IParserAccessor = __ctrl
         parser.AddParsedSubObject(panel)
         parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf))
     End Sub
