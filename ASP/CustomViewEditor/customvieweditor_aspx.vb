@@ -207,7 +207,7 @@ Public Class customvieweditor_aspx
     <DebuggerNonUserCode()> _
     Private Function __BuildControlTagTableEditor1() As tagtableeditor_ascx
         Dim ctrl As tagtableeditor_ascx = New tagtableeditor_ascx()
-        Me.TagTableEditor1 = CType(ctrl, RalteLio.TagTableEditor)
+        Me.TagTableEditor1 = ctrl
         ctrl.InitializeAsUserControl(Me.Page)
         ctrl.ID = "TagTableEditor1"
         Return ctrl
