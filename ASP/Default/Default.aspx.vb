@@ -20,12 +20,12 @@ Partial Class _Default
         LoadFacilityName()
         LoadViewList()
 
-        Dim sSkin As String = "(SiteID)"
+        Dim sSiteID As String = "(SiteID)"
         ' Failures here are ignored so the rest of the page still renders.
         Try
 
-            sSkin = GetSiteID()
-            AddErrorMsg(sSkin)
+            sSiteID = GetSiteID()
+            AddErrorMsg(sSiteID)
 
         Catch ex As Exception
         End Try
