@@ -154,7 +154,7 @@ Public Class tagdisplay_ascx
 
         Dim __parser As Global.System.Web.UI.IParserAccessor
 
-        __parser = CType(__ctrl, Global.System.Web.UI.IParserAccessor)
+        __parser = __ctrl
 
 
         __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl( vbCrLf + "        "))
@@ -268,7 +268,7 @@ Public Class tagdisplay_ascx
 
         Dim __parser As Global.System.Web.UI.IParserAccessor
 
-        __parser = CType(__ctrl, Global.System.Web.UI.IParserAccessor)
+        __parser = __ctrl
 
 
         __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl( vbCrLf + "        "))
@@ -307,7 +307,7 @@ Public Class tagdisplay_ascx
 
         Dim __parser As Global.System.Web.UI.IParserAccessor
 
-        __parser = CType(__ctrl, Global.System.Web.UI.IParserAccessor)
+        __parser = __ctrl
 
 
         __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl( vbCrLf + "    "))
@@ -339,7 +339,7 @@ Public Class tagdisplay_ascx
 
         Dim __parser As Global.System.Web.UI.IParserAccessor
 
-        __parser = CType(__ctrl, Global.System.Web.UI.IParserAccessor)
+        __parser = __ctrl
 
 
         Dim __ctrl1 As Global.System.Web.UI.WebControls.Panel
@@ -376,7 +376,7 @@ Public Class tagdisplay_ascx
 
     Protected ReadOnly Property ApplicationInstance() As Global.System.Web.HttpApplication
         Get
-            Return CType(Me.Context.ApplicationInstance,Global.System.Web.HttpApplication)
+            Return Me.Context.ApplicationInstance
         End Get
     End Property
 
