@@ -1,12 +1,11 @@
 Imports System.Web.UI
 Imports System.Web.UI.WebControls
 Imports System.Web.Profile
-Imports TagDisplayEditor = RalteLio.TagDisplayEditor
 
 Namespace ASP
 <System.Runtime.CompilerServices.CompilerGlobalScope()> _
 Public Class tagdisplayeditor_ascx
-    Inherits TagDisplayEditor
+    Inherits RalteLio.TagDisplayEditor
 
     ''' <summary>
     ''' This is shared by every instance, so only the first construction in the application domain
@@ -34,7 +33,7 @@ Public Class tagdisplayeditor_ascx
     ''' Returning False means handlers such as Page_Load are not wired up by method name, so every
     ''' handler must be attached explicitly.
     ''' </summary>
-    Protected Overloads Overrides ReadOnly Property SupportAutoEvents() As Boolean
+    Protected Overrides ReadOnly Property SupportAutoEvents() As Boolean
         Get
             Return False
         End Get
