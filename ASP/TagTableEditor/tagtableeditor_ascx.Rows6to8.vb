@@ -10,32 +10,27 @@ Partial Public Class tagtableeditor_ascx
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTableRow6() As TableRow
-        Dim result As TableRow
         Dim row As TableRow = New TableRow()
         TableRow6 = row
         row.ApplyStyleSheetSkin(Me.Page)
         row.ID = "TableRow6"
         row.Visible = False
         __BuildControl__control9(row.Cells)
-        result = row
-        Return result
+        Return row
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagTableRowEditorR7() As tagtableroweditor_ascx
-        Dim result As tagtableroweditor_ascx
         Dim editor As tagtableroweditor_ascx = New tagtableroweditor_ascx()
         TagTableRowEditorR7 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagTableRowEditorR7"
         editor.RowNumber = 7
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR7C0() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR7C0 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -44,24 +39,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagtableroweditor_ascx = __BuildControlTagTableRowEditorR7()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR7C1() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR7C1 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR7C1"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR7C1() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR7C1 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -69,24 +60,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR7C1()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR7C2() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR7C2 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR7C2"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR7C2() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR7C2 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -95,24 +82,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR7C2()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR7C3() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR7C3 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR7C3"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR7C3() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR7C3 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -121,24 +104,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR7C3()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR7C4() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR7C4 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR7C4"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR7C4() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR7C4 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -147,24 +126,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR7C4()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR7C5() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR7C5 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR7C5"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR7C5() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR7C5 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -173,24 +148,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR7C5()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR7C6() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR7C6 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR7C6"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR7C6() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR7C6 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -199,24 +170,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR7C6()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR7C7() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR7C7 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR7C7"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR7C7() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR7C7 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -225,24 +192,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR7C7()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR7C8() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR7C8 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR7C8"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR7C8() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR7C8 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -251,24 +214,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR7C8()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR7C9() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR7C9 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR7C9"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR7C9() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR7C9 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -277,24 +236,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR7C9()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR7C10() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR7C10 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR7C10"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR7C10() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR7C10 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -303,24 +258,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR7C10()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR7C11() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR7C11 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR7C11"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR7C11() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR7C11 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -329,24 +280,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR7C11()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR7C12() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR7C12 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR7C12"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR7C12() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR7C12 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -355,8 +302,7 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR7C12()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -392,32 +338,27 @@ Partial Public Class tagtableeditor_ascx
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTableRow7() As TableRow
-        Dim result As TableRow
         Dim row As TableRow = New TableRow()
         TableRow7 = row
         row.ApplyStyleSheetSkin(Me.Page)
         row.ID = "TableRow7"
         row.Visible = False
         __BuildControl__control10(row.Cells)
-        result = row
-        Return result
+        Return row
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagTableRowEditorR8() As tagtableroweditor_ascx
-        Dim result As tagtableroweditor_ascx
         Dim editor As tagtableroweditor_ascx = New tagtableroweditor_ascx()
         TagTableRowEditorR8 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagTableRowEditorR8"
         editor.RowNumber = 8
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR8C0() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR8C0 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -426,24 +367,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagtableroweditor_ascx = __BuildControlTagTableRowEditorR8()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR8C1() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR8C1 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR8C1"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR8C1() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR8C1 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -451,24 +388,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR8C1()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR8C2() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR8C2 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR8C2"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR8C2() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR8C2 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -477,24 +410,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR8C2()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR8C3() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR8C3 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR8C3"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR8C3() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR8C3 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -503,24 +432,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR8C3()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR8C4() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR8C4 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR8C4"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR8C4() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR8C4 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -529,24 +454,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR8C4()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR8C5() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR8C5 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR8C5"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR8C5() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR8C5 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -555,24 +476,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR8C5()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR8C6() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR8C6 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR8C6"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR8C6() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR8C6 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -581,24 +498,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR8C6()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR8C7() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR8C7 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR8C7"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR8C7() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR8C7 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -607,24 +520,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR8C7()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR8C8() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR8C8 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR8C8"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR8C8() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR8C8 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -633,24 +542,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR8C8()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR8C9() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR8C9 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR8C9"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR8C9() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR8C9 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -659,24 +564,20 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR8C9()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlTagDisplayEditorR8C10() As tagdisplayeditor_ascx
-        Dim result As tagdisplayeditor_ascx
         Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
         TagDisplayEditorR8C10 = editor
         editor.InitializeAsUserControl(Me.Page)
         editor.ID = "TagDisplayEditorR8C10"
-        result = editor
-        Return result
+        Return editor
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlCellR8C10() As TableCell
-        Dim result As TableCell
         Dim cell As TableCell = New TableCell()
         CellR8C10 = cell
         cell.ApplyStyleSheetSkin(Me.Page)
@@ -685,8 +586,7 @@ Partial Public Class tagtableeditor_ascx
         Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR8C10()
         Dim accessor As IParserAccessor = cell
         accessor.AddParsedSubObject(editor)
-        result = cell
-        Return result
+        Return cell
     End Function
 End Class
 End Namespace

@@ -1,4 +1,3 @@
-#Region " Tag Table Editor ASP Control "
 Imports System.Web
 Imports System.Web.UI
 Imports System.Web.UI.WebControls
@@ -1268,4 +1267,3 @@ Partial Public Class tagtableeditor_ascx
 
 End Class
 End Namespace
-#End Region

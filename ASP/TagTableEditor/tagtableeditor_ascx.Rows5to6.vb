@@ -8,7 +8,6 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR5C2() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR5C2 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -17,24 +16,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR5C2()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR5C3() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR5C3 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR5C3"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR5C3() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR5C3 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -43,24 +38,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR5C3()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR5C4() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR5C4 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR5C4"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR5C4() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR5C4 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -69,24 +60,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR5C4()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR5C5() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR5C5 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR5C5"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR5C5() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR5C5 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -95,24 +82,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR5C5()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR5C6() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR5C6 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR5C6"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR5C6() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR5C6 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -121,24 +104,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR5C6()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR5C7() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR5C7 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR5C7"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR5C7() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR5C7 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -147,24 +126,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR5C7()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR5C8() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR5C8 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR5C8"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR5C8() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR5C8 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -173,24 +148,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR5C8()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR5C9() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR5C9 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR5C9"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR5C9() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR5C9 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -199,24 +170,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR5C9()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR5C10() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR5C10 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR5C10"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR5C10() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR5C10 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -225,24 +192,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR5C10()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR5C11() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR5C11 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR5C11"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR5C11() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR5C11 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -251,24 +214,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR5C11()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR5C12() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR5C12 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR5C12"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR5C12() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR5C12 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -277,8 +236,7 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR5C12()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
@@ -314,32 +272,27 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTableRow5() As TableRow
-            Dim result As TableRow
             Dim row As TableRow = New TableRow()
             TableRow5 = row
             row.ApplyStyleSheetSkin(Me.Page)
             row.ID = "TableRow5"
             row.Visible = False
             __BuildControl__control8(row.Cells)
-            result = row
-            Return result
+            Return row
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagTableRowEditorR6() As tagtableroweditor_ascx
-            Dim result As tagtableroweditor_ascx
             Dim editor As tagtableroweditor_ascx = New tagtableroweditor_ascx()
             TagTableRowEditorR6 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagTableRowEditorR6"
             editor.RowNumber = 6
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR6C0() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR6C0 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -348,24 +301,20 @@ Namespace ASP
             Dim editor As tagtableroweditor_ascx = __BuildControlTagTableRowEditorR6()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR6C1() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR6C1 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR6C1"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR6C1() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR6C1 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -373,24 +322,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR6C1()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR6C2() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR6C2 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR6C2"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR6C2() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR6C2 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -399,24 +344,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR6C2()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR6C3() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR6C3 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR6C3"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR6C3() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR6C3 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -425,24 +366,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR6C3()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR6C4() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR6C4 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR6C4"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR6C4() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR6C4 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -451,24 +388,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR6C4()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR6C5() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR6C5 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR6C5"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR6C5() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR6C5 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -477,24 +410,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR6C5()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR6C6() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR6C6 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR6C6"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR6C6() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR6C6 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -503,24 +432,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR6C6()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR6C7() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR6C7 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR6C7"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR6C7() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR6C7 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -529,24 +454,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR6C7()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR6C8() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR6C8 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR6C8"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR6C8() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR6C8 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -555,24 +476,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR6C8()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR6C9() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR6C9 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR6C9"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR6C9() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR6C9 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -581,24 +498,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR6C9()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR6C10() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR6C10 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR6C10"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR6C10() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR6C10 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -607,24 +520,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR6C10()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR6C11() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR6C11 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR6C11"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR6C11() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR6C11 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -633,24 +542,20 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR6C11()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlTagDisplayEditorR6C12() As tagdisplayeditor_ascx
-            Dim result As tagdisplayeditor_ascx
             Dim editor As tagdisplayeditor_ascx = New tagdisplayeditor_ascx()
             TagDisplayEditorR6C12 = editor
             editor.InitializeAsUserControl(Me.Page)
             editor.ID = "TagDisplayEditorR6C12"
-            result = editor
-            Return result
+            Return editor
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControlCellR6C12() As TableCell
-            Dim result As TableCell
             Dim cell As TableCell = New TableCell()
             CellR6C12 = cell
             cell.ApplyStyleSheetSkin(Me.Page)
@@ -659,8 +564,7 @@ Namespace ASP
             Dim editor As tagdisplayeditor_ascx = __BuildControlTagDisplayEditorR6C12()
             Dim parser As IParserAccessor = cell
             parser.AddParsedSubObject(editor)
-            result = cell
-            Return result
+            Return cell
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
