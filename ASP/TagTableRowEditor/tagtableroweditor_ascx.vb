@@ -22,12 +22,12 @@ Namespace ASP
             MyBase.New()
             ' Relative URLs resolved by this control are taken from this path.
             Me.AppRelativeVirtualPath = "~/TagTableRowEditor.ascx"
-            If (Not (Global.ASP.tagtableroweditor_ascx.__initialized) = True) Then
+            If Not Global.ASP.tagtableroweditor_ascx.__initialized Then
                 Global.ASP.tagtableroweditor_ascx.__initialized = True
             End If
         End Sub
 
-        Protected Shadows ReadOnly Property Profile() As Global.System.Web.Profile.DefaultProfile
+        Protected ReadOnly Property Profile() As Global.System.Web.Profile.DefaultProfile
             Get
                 Return CType(Me.Context.Profile, Global.System.Web.Profile.DefaultProfile)
             End Get
@@ -102,18 +102,18 @@ Namespace ASP
             Dim __ctrl1 As Global.System.Web.UI.WebControls.LinkButton
             __ctrl1 = Me.__BuildControlMoveUpButton
             ' The order of adding sets the render order: up, down, then delete.
-            Dim __parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl, Global.System.Web.UI.IParserAccessor)
+            Dim __parser As Global.System.Web.UI.IParserAccessor = __ctrl
             __parser.AddParsedSubObject(__ctrl1)
             ' A line break between links stacks the three links vertically.
-            __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) + Global.Microsoft.VisualBasic.ChrW(10) + "<br />" + Global.Microsoft.VisualBasic.ChrW(13) + Global.Microsoft.VisualBasic.ChrW(10)))
+            __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf + "<br />" + vbCrLf))
             Dim __ctrl2 As Global.System.Web.UI.WebControls.LinkButton
             __ctrl2 = Me.__BuildControlMoveDownButton
             __parser.AddParsedSubObject(__ctrl2)
-            __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) + Global.Microsoft.VisualBasic.ChrW(10) + "<br />" + Global.Microsoft.VisualBasic.ChrW(13) + Global.Microsoft.VisualBasic.ChrW(10)))
+            __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf + "<br />" + vbCrLf))
             Dim __ctrl3 As Global.System.Web.UI.WebControls.LinkButton
             __ctrl3 = Me.__BuildControlDeleteButton
             __parser.AddParsedSubObject(__ctrl3)
-            __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) + Global.Microsoft.VisualBasic.ChrW(10)))
+            __parser.AddParsedSubObject(New Global.System.Web.UI.LiteralControl(vbCrLf))
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
@@ -139,10 +139,8 @@ Namespace __ASP
         End Sub
 
         Public Shared Function Create_ASP_tagtableroweditor_ascx() As Object
-            Dim o As Object
             ' Each call returns a new control, so no instance is shared between requests.
-            o = New ASP.tagtableroweditor_ascx()
-            Return o
+            Return New ASP.tagtableroweditor_ascx()
         End Function
     End Class
 End Namespace
