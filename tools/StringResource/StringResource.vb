@@ -1,5 +1,6 @@
-' Build tool of part 013: writes a text file as the page's string resource, the Win32 resource
-' with id 101 that ReadStringResource finds, padded with spaces to the size the page reads.
+' Build tool of View.aspx's page class (ASP/View): writes a text file as the page's string
+' resource, the Win32 resource with id 101 that ReadStringResource finds, padded with spaces to the
+' size the page reads.
 '
 '   dotnet StringResource.dll <text file> <size> <.res file>
 Imports System.IO
