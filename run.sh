@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Builds the site and serves it on 127.0.0.1: the SQL Server stand-in (stubs/SqlServer) with its
-# data, Mono's fastcgi-mono-server4 with the web root 014_RalteLio/src, and nginx in front of it.
+# data, Mono's fastcgi-mono-server4 with the web root RalteLio/, and nginx in front of it.
 # Runs in the foreground until stopped (Ctrl+C); every service it started stops with it.
 #
 #   ./run.sh [--no-build] [--data FILE] [--http PORT] [--fastcgi PORT]
@@ -9,7 +9,7 @@
 # The stand-in listens on the port that Web.config's connection strings name.
 set -euo pipefail
 top=$(cd "$(dirname "$0")" && pwd)
-webroot="$top/014_RalteLio/src"
+webroot="$top/RalteLio"
 build=1
 data="$top/stubs/SqlServer/SampleData.xml"
 http=8080
