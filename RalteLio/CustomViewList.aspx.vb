@@ -132,8 +132,7 @@ Partial Public Class CustomViewList
     End Function
 
     Private Function GetWebViewIDToDeleteFromQueryString() As String
-        Dim toDelete As String = Request.QueryString("delete")
-        Return toDelete
+        Return Request.QueryString("delete")
 
     End Function
 

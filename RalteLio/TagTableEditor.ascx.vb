@@ -4,6 +4,9 @@ Imports System.Web.UI.WebControls
 Partial Public Class TagTableEditor
     Inherits System.Web.UI.UserControl
 
+    Public Sub New()
+    End Sub
+
 #Region "Table Manipulation Methods"
 
     Private Property ColumnCount() As Integer

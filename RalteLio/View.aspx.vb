@@ -96,9 +96,9 @@ Partial Class View
         ' Without cookies the interval cannot be changed, so the editor is hidden and the default
         ' goes out as a Refresh header.
         If Not Request.Browser.Cookies Then
-            Dim myRfreshIntervalPanel As Panel = CType(FindControl("RefreshIntervalPanel"), Panel)
-            If Not myRfreshIntervalPanel Is Nothing Then
-                myRfreshIntervalPanel.Visible = False
+            Dim myRefreshIntervalPanel As Panel = CType(FindControl("RefreshIntervalPanel"), Panel)
+            If Not myRefreshIntervalPanel Is Nothing Then
+                myRefreshIntervalPanel.Visible = False
             End If
             If myRefreshInterval > 0 Then
                 Context.Response.AddHeader("Refresh", CStr(myRefreshInterval))

@@ -80,21 +80,17 @@ Public Class CurrentVMCRecord
     Public Property MC() As Integer?
         Get
             If Not Me.mMC.HasValue Then
-                Dim iNothing As New Integer?
-                Return iNothing
+                Return Nothing
             Else
-                Dim iMC As New Integer?(Me.mMC.Value)
-                Return iMC
+                Return New Integer?(Me.mMC.Value)
             End If
         End Get
         Set(ByVal Value As Integer?)
             ' Nothing passed in is stored as Nothing, so an absent MC reads back as Nothing.
             If Not Value.HasValue Then
-                Dim sNothing As New Short?
-                Me.mMC = sNothing
+                Me.mMC = Nothing
             Else
-                Dim sMC As New Short?(CShort(Value.Value))
-                Me.mMC = sMC
+                Me.mMC = New Short?(CShort(Value.Value))
             End If
         End Set
     End Property

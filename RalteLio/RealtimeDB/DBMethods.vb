@@ -116,9 +116,9 @@ Public Class DBMethods
                     record.XValue = myReader.GetString(4)
                 End If
                 If myReader.IsDBNull(5) Then
-                    record.ModDate = CType(Nothing, DateTime?)
+                    record.ModDate = Nothing
                 Else
-                    record.ModDate = CType(myReader.GetDateTime(5), DateTime?)
+                    record.ModDate = myReader.GetDateTime(5)
                 End If
                 If Not myReader.IsDBNull(6) Then
                     record.RecordID = myReader.GetGuid(6).ToString
@@ -461,7 +461,7 @@ Public Class DBMethods
                     If Not myReader.IsDBNull(5) Then
                         ' GetInt16 requires a smallint column; any other type throws
                         ' InvalidCastException and ends the load.
-                        record.Precision = CType(myReader.GetInt16(5), Integer?)
+                        record.Precision = myReader.GetInt16(5)
                     End If
                     recordList.Add(record)
                 End If
@@ -536,7 +536,7 @@ Public Class DBMethods
                     vmcData.IntervalType = myReader.GetString(2)
                     vmcData.TStamp = myReader.GetDateTime(3)
                     If Not myReader.IsDBNull(4) Then
-                        vmcData.Value = CType(myReader.GetDecimal(4), Decimal?)
+                        vmcData.Value = myReader.GetDecimal(4)
                     End If
                     If Not myReader.IsDBNull(5) Then
                         ' GetValue with CInt accepts whatever numeric type the column has, where
@@ -545,7 +545,7 @@ Public Class DBMethods
                     End If
                     If Not myReader.IsDBNull(6) Then
                         ' As with tag definitions, Precision must be a smallint column.
-                        vmcData.Precision = CType(myReader.GetInt16(6), Integer?)
+                        vmcData.Precision = myReader.GetInt16(6)
                     End If
                     If Not myReader.IsDBNull(7) Then
                         vmcData.MCHtmlBackcolor = myReader.GetString(7)
@@ -791,7 +791,7 @@ Public Class DBMethods
                     End If
                     record.ActiveDate = myReader.GetDateTime(5)
                     If Not myReader.IsDBNull(6) Then
-                        record.InactiveDate = CType(myReader.GetDateTime(6), DateTime?)
+                        record.InactiveDate = myReader.GetDateTime(6)
                     End If
                     If Not myReader.IsDBNull(7) Then
                         record.XAckData = myReader.GetString(7)

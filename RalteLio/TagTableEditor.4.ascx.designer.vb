@@ -1,4 +1,0 @@
-Partial Public Class TagTableEditor
-    Inherits System.Web.UI.UserControl
-
-End Class

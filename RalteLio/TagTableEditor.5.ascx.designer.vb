@@ -1,7 +1,0 @@
-Option Strict On
-Option Explicit On
-
-Partial Public Class TagTableEditor
-    Inherits System.Web.UI.UserControl
-  
-End Class
