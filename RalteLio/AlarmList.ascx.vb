@@ -32,9 +32,9 @@ Public Class AlarmList
         'Display the text to describe them. Perhaps somewhere this should be changeable, but not now.
         Dim isHoursAlarmDisplayed As Boolean = True
         If isHoursAlarmDisplayed Then
-            AlarmListTimeframeLabel.Text = String.Format("Alarms for previous {0} hours are displayed", 12.0)
+            AlarmListTimeframeLabel.Text = String.Format("Alarms for previous {0} hours are displayed", AlarmProcessor.MinDisplayDurationWhenInactive / 60)
         Else
-            AlarmListTimeframeLabel.Text = String.Format("Alarms for previous {0} minutes are displayed", 720)
+            AlarmListTimeframeLabel.Text = String.Format("Alarms for previous {0} minutes are displayed", AlarmProcessor.MinDisplayDurationWhenInactive)
 
         End If
         Try
