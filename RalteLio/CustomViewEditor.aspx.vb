@@ -7,8 +7,7 @@ Public Class CustomViewEditor
 
 #Region " Private types "
     ''' <summary>
-    ''' Values follow the order of the views in MultiView1. The handlers below set the same numbers
-    ''' as plain literals, so any reordering must be made in both places.
+    ''' Values follow the order of the views in MultiView1.
     ''' </summary>
     Public Enum ActiveIndex
         Editor = 0
@@ -22,7 +21,7 @@ Public Class CustomViewEditor
         ' Loads only on the first request. On postbacks the controls keep the user's edits. With
         ' no customguid the editor starts empty.
         If Not Me.Page.IsPostBack Then
-            MultiView1.ActiveViewIndex = 0
+            MultiView1.ActiveViewIndex = ActiveIndex.Editor
             Dim guid As String = GetCustomWebViewGuidFromQueryString()
             If Not String.IsNullOrEmpty(guid) Then
                 LoadFromDatabase(guid)
@@ -36,9 +35,9 @@ Public Class CustomViewEditor
     ''' </summary>
     Private Function LoadFromDatabase(ByVal viewGuid As String) As Boolean
         Try
-            Dim customCL = DBMethods.LoadCustomWebViewDefRecord(Me.Page.Trace, viewGuid, Nothing)
-            TitleTextBox.Text = customCL.Title
-            TagTableEditor1.DeserializeFromXML(customCL.XValue)
+            Dim customViewRecord = DBMethods.LoadCustomWebViewDefRecord(Me.Page.Trace, viewGuid, Nothing)
+            TitleTextBox.Text = customViewRecord.Title
+            TagTableEditor1.DeserializeFromXML(customViewRecord.XValue)
             Return True
         Catch ex As Exception
             Trace.Warn("Exception", String.Format("RALTELIO-0026; View={0}", viewGuid), ex)
@@ -49,11 +48,11 @@ Public Class CustomViewEditor
 #Region " Save Button handlers "
     Protected Sub SaveButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
         TagTableEditor1.OkAll()
-        MultiView1.ActiveViewIndex = 1
+        MultiView1.ActiveViewIndex = ActiveIndex.ConfirmSave
     End Sub
 
     Protected Sub ConfirmSaveNoButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConfirmSaveNoButton.Click
-        MultiView1.ActiveViewIndex = 0
+        MultiView1.ActiveViewIndex = ActiveIndex.Editor
     End Sub
 
     ''' <summary>
@@ -61,7 +60,7 @@ Public Class CustomViewEditor
     ''' </summary>
     Protected Sub ConfirmSaveYes1Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConfirmSaveYes1Button.Click
         Dim newRecID = SaveToDatabase()
-        MultiView1.ActiveViewIndex = 0
+        MultiView1.ActiveViewIndex = ActiveIndex.Editor
         If Not String.IsNullOrEmpty(newRecID) Then
             Response.Redirect("~/Default.aspx")
         End If
@@ -75,7 +74,7 @@ Public Class CustomViewEditor
     Protected Sub ConfirmSaveYes2Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConfirmSaveYes2Button.Click
         Dim recID = GetCustomWebViewGuidFromQueryString()
         Dim newRecID = SaveToDatabase()
-        MultiView1.ActiveViewIndex = 0
+        MultiView1.ActiveViewIndex = ActiveIndex.Editor
         If Not String.IsNullOrEmpty(newRecID) Then
             Response.Redirect(String.Format("~/CustomViewEditor.aspx?customguid={0}", newRecID))
         End If
@@ -110,16 +109,16 @@ Public Class CustomViewEditor
     End Sub
 
     Protected Sub CancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
-        MultiView1.ActiveViewIndex = 2
+        MultiView1.ActiveViewIndex = ActiveIndex.ConfirmCancel
     End Sub
 
     Protected Sub ConfirmCancelYesButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConfirmCancelYesButton.Click
-        MultiView1.ActiveViewIndex = 0
+        MultiView1.ActiveViewIndex = ActiveIndex.Editor
         Response.Redirect("~/Default.aspx")
     End Sub
 
     Protected Sub ConfirmCancelNoButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConfirmCancelNoButton.Click
-        MultiView1.ActiveViewIndex = 0
+        MultiView1.ActiveViewIndex = ActiveIndex.Editor
     End Sub
 #End Region
 

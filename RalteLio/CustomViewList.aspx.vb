@@ -9,7 +9,7 @@ Partial Public Class CustomViewList
     Inherits System.Web.UI.Page
 
     ''' <summary>
-    ''' Enum of the actviveViewIndex for the MultiView1 control.
+    ''' Enum of the ActiveViewIndex for the MultiView1 control.
     ''' </summary>
     ''' <remarks></remarks>
     Private Enum ViewIndex
